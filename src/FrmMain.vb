@@ -548,7 +548,7 @@ SkipErr:
         LblFileCount.Text = count & "  Files"
         ' A command-line run lists once, saves the file and closes. FormClosed then skips writing
         ' the settings.
-        If strCommandLine <> "" Then FrmMain.Close()
+        If strCommandLine <> "" Then Me.Close()
         Exit Sub
 ' Any error during listing or saving, such as a missing folder, ends up here. The list is replaced
 ' by the top level of C:\Users, showing names only, with no commas, no exclusion and no file
