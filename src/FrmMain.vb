@@ -94,6 +94,7 @@ SkipErr:
             If xp2 <> "1" Then
                 MsgBox("You must enclose each argument in quotation marks")
                 Me.Close()
+                Exit Sub
             End If
 
             '---------------------------------------------------------------------------------------------------------------------------------------
