@@ -39,6 +39,11 @@ Public Class CommandLineTests
         End Using
     End Function
 
+    ''' <summary>Puts each value in quote marks, as the program wants them.</summary>
+    Private Shared Function Quoted(ParamArray values As String()) As String
+        Return """" & String.Join(""" """, values) & """"
+    End Function
+
     ''' <summary>Checks the saved list's name against the default name, today's date and the extension, and takes its lines.</summary>
     Private Function SavedList(name As String, extension As String) As String()
         Dim saved = Assert.Single(Directory.GetFiles(Out))
@@ -53,7 +58,7 @@ Public Class CommandLineTests
     Public Sub SubfoldersGoIntoCsvOfNamesAndStoredSettingsStay()
         StoreSettings("Name", "kept")
         Dim stored = StoredSettingsFile()
-        Assert.True(Run("""s1"" ""c"" ""list"" """ & Data & """ """ & Out & """ """""))
+        Assert.True(Run(Quoted("s1", "c", "list", Data, Out, "")))
         Assert.Equal({"a.log,", "a.txt,", "b.txt,", "sub/c.txt,"}, SavedList("list", "csv"))
         Assert.Equal(stored, StoredSettingsFile())
     End Sub
@@ -61,23 +66,23 @@ Public Class CommandLineTests
     <Fact>
     Public Sub TopFolderOnlyGoesIntoTxt()
         StoreSettings()
-        Assert.True(Run("""s0"" ""t"" ""list"" """ & Data & """ """ & Out & """ """""))
+        Assert.True(Run(Quoted("s0", "t", "list", Data, Out, "")))
         Assert.Equal({"a.log", "a.txt", "b.txt"}, SavedList("list", "txt"))
     End Sub
 
     <Fact>
     Public Sub ExclusionIsTestedAgainstTheWholePath()
         StoreSettings()
-        Assert.True(Run("""s1"" ""t"" ""list"" """ & Data & """ """ & Out & """ ""sub"""))
+        Assert.True(Run(Quoted("s1", "t", "list", Data, Out, "sub")))
         Assert.Equal({"a.log", "a.txt", "b.txt"}, SavedList("list", "txt"))
-        Assert.True(Run("""s1"" ""t"" ""list"" """ & Data & """ """ & Out & """ """ & Path.GetFileName(Data) & """"))
+        Assert.True(Run(Quoted("s1", "t", "list", Data, Out, Path.GetFileName(Data))))
         Assert.Empty(SavedList("list", "txt"))
     End Sub
 
     <Fact>
     Public Sub EmptyPairsFallBackToStoredSettings()
         StoreSettings("Name", "stored", "Dir", Data, "Dir2", Out, "Path", "1", "Filename", "a", "Ext", "txt")
-        Assert.True(Run("""s0"" """" """" """" """" """""))
+        Assert.True(Run(Quoted("s0", "", "", "", "", "")))
         Assert.Equal({Data & "/a.txt"}, SavedList("stored", "txt"))
     End Sub
 
