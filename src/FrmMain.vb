@@ -511,17 +511,16 @@ SkipErr:
         Dim PathDate As String
         ' The date is split and rejoined as year-month-day without zero padding. The time uses
         ' dots because a colon is not allowed in a file name, so 9:05:07 becomes "9.05.07".
-        PathDate = DateString
         Dim PathTime As DateTime
         PathTime = TimeOfDay
         Dim PathFile As String
         PathFile = lblDefaultFileName.Text
         Dim StrDay As String
-        StrDay = Day(PathDate)
+        StrDay = Day(Today)
         Dim StrMonth As String
-        StrMonth = Month(PathDate)
+        StrMonth = Month(Today)
         Dim StrYear As String
-        StrYear = Year(PathDate)
+        StrYear = Year(Today)
         PathDate = StrYear & "-" & StrMonth & "-" & StrDay
         Dim StrTime As String
         StrTime = PathTime.ToString("H.mm.ss")
