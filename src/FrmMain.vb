@@ -383,8 +383,7 @@ SkipErr:
                     For Each s In testArray
                         Dim testCompare0 As String = s
                         ' The exclusion text is tested as a substring of the full path, folder
-                        ' part included, even when only names are shown. This test exists only in
-                        ' the subfolder branches.
+                        ' part included, even when only names are shown.
                         If Exclude <> "" Then
                             ExcludeDetect = InStr(testCompare0, Exclude)
                             If ExcludeDetect = "0" Then
@@ -468,7 +467,7 @@ SkipErr:
                     Dim testArray As String() = IO.Directory.GetFiles(LblFldrPath.Text, StrFilename & "." & StrExt, IO.SearchOption.TopDirectoryOnly)
                     Dim s As String
                     For Each s In testArray
-                        ListBox1.Items.Add(s & ",")
+                        If Exclude = "" Or InStr(s, Exclude) = 0 Then ListBox1.Items.Add(s & ",")
                         '--------------------------------------------------------------
                     Next
                 Else
@@ -480,7 +479,7 @@ SkipErr:
                         newsize = LenIt
                         newsize = Len(s) - newsize
                         '----------------------------------------------------------------------------------------------------------------------
-                        ListBox1.Items.Add(VB.Right(s, newsize) & ",")
+                        If Exclude = "" Or InStr(s, Exclude) = 0 Then ListBox1.Items.Add(VB.Right(s, newsize) & ",")
                     Next
                 End If
                 '------------------------------------------------------------------
@@ -489,7 +488,7 @@ SkipErr:
                     Dim testArray As String() = IO.Directory.GetFiles(LblFldrPath.Text, StrFilename & "." & StrExt, IO.SearchOption.TopDirectoryOnly)
                     Dim s As String
                     For Each s In testArray
-                        ListBox1.Items.Add(s)
+                        If Exclude = "" Or InStr(s, Exclude) = 0 Then ListBox1.Items.Add(s)
                         '--------------------------------------------------------------
                     Next
                 Else
@@ -501,7 +500,7 @@ SkipErr:
                         newsize = LenIt
                         newsize = Len(s) - newsize
                         '----------------------------------------------------------------------------------------------------------------------
-                        ListBox1.Items.Add(VB.Right(s, newsize))
+                        If Exclude = "" Or InStr(s, Exclude) = 0 Then ListBox1.Items.Add(VB.Right(s, newsize))
                     Next
                 End If
             End If
