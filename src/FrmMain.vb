@@ -549,29 +549,15 @@ SkipErr:
         ' the settings.
         If strCommandLine <> "" Then Me.Close()
         Exit Sub
-' Any error during listing or saving, such as a missing folder, ends up here. The list is replaced
-' by the top level of C:\Users, showing names only, with no commas, no exclusion and no file
-' written.
+' Any error during listing or saving, such as a missing folder, ends up here. The error is shown,
+' the list is cleared and no file is written; a command-line run then closes.
 SkipErr:
-        Dim LenIt2 As Single
-        ' Len("C:\Users") is 8, so names start at character 9, just after the backslash.
-        LenIt2 = Len("C:\Users")
-        If LenIt2 = 3 Then LenIt2 = 2
-        LenIt2 = LenIt2 + 1
+        MsgBox(Err.Description)
         ListBox1.Items.Clear()
-        Dim testArray0 As String() = IO.Directory.GetFiles("C:\Users", StrFilename & "." & StrExt, IO.SearchOption.TopDirectoryOnly)
-        Dim s0 As String
-        For Each s0 In testArray0
-            '----------------------------------------------------------------------------------------------------------------------
-            Dim newsize2 As Single 'Calculate the Number of Directory Characters
-            newsize2 = LenIt2
-            newsize2 = Len(s0) - newsize2
-            '----------------------------------------------------------------------------------------------------------------------
-            ListBox1.Items.Add(VB.Right(s0, newsize2))
-        Next
         Dim count2 As Single
         count2 = ListBox1.Items.Count
         LblFileCount.Text = count2 & "  Files"
+        If strCommandLine <> "" Then Me.Close()
     End Sub
     Private Sub ManageFilesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ManageFilesToolStripMenuItem.Click
         OpenFileDialog1.InitialDirectory = lblFilePath.Text

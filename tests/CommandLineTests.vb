@@ -31,7 +31,8 @@ Public Class CommandLineTests
         Dim exe = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "WindowsApplication1.exe")
         Using program = Process.Start(New ProcessStartInfo("mono", exe & " " & commandLine.Replace("""", "\""")) With {.UseShellExecute = False})
             If pressOk Then
-                Process.Start(New ProcessStartInfo("xdotool", "search --sync --name ^WindowsApplication1$ windowfocus --sync key Return") With {.UseShellExecute = False}).WaitForExit(30000)
+                ' Window 0 sends the key through XTEST, so its release is not lost when the press closes the window.
+                Process.Start(New ProcessStartInfo("xdotool", "search --sync --name ^WindowsApplication1$ windowfocus --sync key --window 0 Return") With {.UseShellExecute = False}).WaitForExit(30000)
             End If
             If program.WaitForExit(30000) Then Return True
             program.Kill()
@@ -86,6 +87,13 @@ Public Class CommandLineTests
         StoreSettings("Name", "stored", "Dir", Data, "Dir2", Out, "Path", "1", "Filename", "a", "Ext", "txt")
         Assert.True(Run(Quoted("s0", "", "", "", "", "")))
         Assert.Equal({Data & "/a.txt"}, SavedList("stored", "txt"))
+    End Sub
+
+    <Fact>
+    Public Sub MissingFolderIsReportedAndTheRunEndsWithoutSaving()
+        StoreSettings()
+        Assert.True(Run(Quoted("s0", "t", "list", Data & "-missing", Out, ""), pressOk:=True))
+        Assert.Empty(Directory.GetFiles(Out))
     End Sub
 
     <Fact>
