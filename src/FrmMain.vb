@@ -16,7 +16,6 @@ Public Class FrmMain
     Dim ExcludeDetect As Single
     Dim intQ As Single
     Dim SavePath2 As String
-    Dim SavePath3 As String
     Dim strCommandLine As String
     Dim StrFilename As String
     Dim StrExt As String
@@ -205,7 +204,7 @@ SkipErr:
         If lblFilePath.Text = "C:\Users" Then
             FolderBrowserDialog2.SelectedPath = lblFilePath.Text
             FolderBrowserDialog2.Description = "Select a Folder For Your Saved List Files"
-            Dim result2 As String = FolderBrowserDialog2.ShowDialog()
+            FolderBrowserDialog2.ShowDialog()
             If FolderBrowserDialog2.SelectedPath <> "" Then
                 lblFilePath.Text = FolderBrowserDialog2.SelectedPath
             Else : lblFilePath.Text = "C:\Users"
@@ -246,7 +245,7 @@ SkipErr:
         ' previous folder.
         FolderBrowserDialog1.ShowNewFolderButton = False
         FolderBrowserDialog1.SelectedPath = LblFldrPath.Text
-        Dim result As String = FolderBrowserDialog1.ShowDialog()
+        FolderBrowserDialog1.ShowDialog()
         If FolderBrowserDialog1.SelectedPath <> "" Then
             LblFldrPath.Text = FolderBrowserDialog1.SelectedPath
         Else : LblFldrPath.Text = "C:\Users"
@@ -381,39 +380,37 @@ SkipErr:
                     Dim testArray As String() = System.IO.Directory.GetFiles(LblFldrPath.Text, StrFilename & "." & StrExt, IO.SearchOption.AllDirectories)
                     Dim s As String
                     For Each s In testArray
-                        Dim testCompare0 As String = s
                         ' The exclusion text is tested as a substring of the full path, folder
                         ' part included, even when only names are shown.
                         If Exclude <> "" Then
-                            ExcludeDetect = InStr(testCompare0, Exclude)
+                            ExcludeDetect = InStr(s, Exclude)
                             If ExcludeDetect = "0" Then
-                                ListBox1.Items.Add(testCompare0 & ",")
+                                ListBox1.Items.Add(s & ",")
                             End If
-                        Else : ListBox1.Items.Add(testCompare0 & ",")
+                        Else : ListBox1.Items.Add(s & ",")
                         End If
                     Next
                 Else
                     Dim testArray As String() = System.IO.Directory.GetFiles(LblFldrPath.Text, StrFilename & "." & StrExt, IO.SearchOption.AllDirectories)
                     Dim s As String
                     For Each s In testArray
-                        Dim testCompare01 As String = s
                         If Exclude <> "" Then
-                            ExcludeDetect = InStr(testCompare01, Exclude)
+                            ExcludeDetect = InStr(s, Exclude)
                             If ExcludeDetect = "0" Then
                                 '----------------------------------------------------------------------------------------------------------------------
                                 Dim newsize As Single 'Calculate the Number of Directory Characters
                                 newsize = LenIt
-                                newsize = Len(testCompare01) - newsize
+                                newsize = Len(s) - newsize
                                 '----------------------------------------------------------------------------------------------------------------------
-                                ListBox1.Items.Add(VB.Right(testCompare01, newsize) & ",")
+                                ListBox1.Items.Add(VB.Right(s, newsize) & ",")
                             End If
                         Else
                             '----------------------------------------------------------------------------------------------------------------------
                             Dim newsize As Single 'Calculate the Number of Directory Characters
                             newsize = LenIt
-                            newsize = Len(testCompare01) - newsize
+                            newsize = Len(s) - newsize
                             '----------------------------------------------------------------------------------------------------------------------
-                            ListBox1.Items.Add(VB.Right(testCompare01, newsize) & ",")
+                            ListBox1.Items.Add(VB.Right(s, newsize) & ",")
                         End If
                     Next
                 End If
@@ -423,9 +420,8 @@ SkipErr:
                     Dim testArray As String() = System.IO.Directory.GetFiles(LblFldrPath.Text, StrFilename & "." & StrExt, IO.SearchOption.AllDirectories)
                     Dim s As String
                     For Each s In testArray
-                        Dim testCompare02 As String = s
                         If Exclude <> "" Then
-                            ExcludeDetect = InStr(testCompare02, Exclude)
+                            ExcludeDetect = InStr(s, Exclude)
                             If ExcludeDetect = "0" Then
                                 ListBox1.Items.Add(s)
                             End If
@@ -436,24 +432,23 @@ SkipErr:
                     Dim testArray As String() = System.IO.Directory.GetFiles(LblFldrPath.Text, StrFilename & "." & StrExt, IO.SearchOption.AllDirectories)
                     Dim s As String
                     For Each s In testArray
-                        Dim testCompare03 As String = s
                         If Exclude <> "" Then
-                            ExcludeDetect = InStr(testCompare03, Exclude)
+                            ExcludeDetect = InStr(s, Exclude)
                             If ExcludeDetect = "0" Then
                                 '----------------------------------------------------------------------------------------------------------------------
                                 Dim newsize As Single 'Calculate the Number of Directory Characters
                                 newsize = LenIt
-                                newsize = Len(testCompare03) - newsize
+                                newsize = Len(s) - newsize
                                 '----------------------------------------------------------------------------------------------------------------------
-                                ListBox1.Items.Add(VB.Right(testCompare03, newsize))
+                                ListBox1.Items.Add(VB.Right(s, newsize))
                             End If
                         Else
                             '----------------------------------------------------------------------------------------------------------------------
                             Dim newsize As Single 'Calculate the Number of Directory Characters
                             newsize = LenIt
-                            newsize = Len(testCompare03) - newsize
+                            newsize = Len(s) - newsize
                             '----------------------------------------------------------------------------------------------------------------------
-                            ListBox1.Items.Add(VB.Right(testCompare03, newsize))
+                            ListBox1.Items.Add(VB.Right(s, newsize))
                         End If
                     Next
                 End If
@@ -566,8 +561,7 @@ SkipErr:
         If (OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK) Then
             ' FileName holds only the first selected file, so only that file is opened even when
             ' several are selected.
-            SavePath3 = OpenFileDialog1.FileName
-            System.Diagnostics.Process.Start(SavePath3)
+            System.Diagnostics.Process.Start(OpenFileDialog1.FileName)
         End If
     End Sub
     Private Sub SelectFileSaveFolderToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectFileSaveFolderToolStripMenuItem.Click
@@ -575,7 +569,7 @@ SkipErr:
         ' As with the list folder, cancelling keeps the current save folder because SelectedPath
         ' is preset.
         FolderBrowserDialog2.SelectedPath = lblFilePath.Text
-        Dim result2 As String = FolderBrowserDialog2.ShowDialog()
+        FolderBrowserDialog2.ShowDialog()
         If FolderBrowserDialog2.SelectedPath <> "" Then
             lblFilePath.Text = FolderBrowserDialog2.SelectedPath
         Else : lblFilePath.Text = "C:\Users"
