@@ -35,19 +35,11 @@ Public Class FrmMain
             StrExt = LblExt.Text
         Else : StrExt = "*"
         End If
-        Dim LenIt As Single
-        LenIt = Len(LblFldrPath.Text)
-        If LenIt = 3 Then LenIt = 2
-        LenIt = LenIt + 1
         Dim count As Single
         count = ListBox1.Items.Count
         LblFileCount.Text = count & "  Files"
         Exit Sub
 SkipErr:
-        Dim LenIt2 As Single
-        LenIt2 = Len(LblFldrPath.Text)
-        If LenIt2 = 3 Then LenIt2 = 2
-        LenIt2 = LenIt2 + 1
         Dim count2 As Single
         count2 = ListBox1.Items.Count
         LblFileCount.Text = count2 & "  Files"
@@ -83,7 +75,6 @@ SkipErr:
         strCommandLine = Command()
         Dim xp As Single
         Dim xp2 As Single
-        Dim LenIt2 As Single
         If strCommandLine <> "" Then
             args = strCommandLine
             '---------------------------------------------------------------------------------------------------------------------------------------
@@ -210,15 +201,8 @@ SkipErr:
             Else : lblFilePath.Text = "C:\Users"
             End If
             FrmOptions.txtbxSaveFolder.Text = lblFilePath.Text
-            Dim LenIt As Single
-            LenIt = Len(lblFilePath.Text)
-            If LenIt = 3 Then LenIt = 2
-            LenIt = LenIt + 1     'Add 1 To The Directory Character Count So When Displaying We Begin At The Name And Not The Backslash
             count = ListBox1.Items.Count
             LblFileCount.Text = count & "  Files"
-            LenIt2 = Len(lblFilePath.Text)
-            If LenIt2 = 3 Then LenIt2 = 2
-            LenIt2 = LenIt2 + 1     'Add 1 To The Directory Character Count So When Displaying We Begin At The Name And Not The Backslash
             ListBox1.Items.Clear()
             count = ListBox1.Items.Count
         End If
@@ -232,9 +216,6 @@ SkipErr:
 ' step keep their designer values.
 SkipErr:
         lblFilePath.Text = "C:\Users"
-        LenIt2 = Len(lblFilePath.Text)
-        If LenIt2 = 3 Then LenIt2 = 2
-        LenIt2 = LenIt2 + 1     'Add 1 To The Directory Character Count So When Displaying We Begin At The Name And Not The Backslash
         ListBox1.Items.Clear()
         count = ListBox1.Items.Count
         LblFileCount.Text = count & "  Files"
@@ -251,19 +232,11 @@ SkipErr:
         Else : LblFldrPath.Text = "C:\Users"
         End If
         FrmOptions.txtbxListFolder.Text = LblFldrPath.Text
-        Dim LenIt As Single
-        LenIt = Len(LblFldrPath.Text)
-        If LenIt = 3 Then LenIt = 2
-        LenIt = LenIt + 1     'Add 1 To The Directory Character Count So When Displaying We Begin At The Name And Not The Backslash
         Dim count As Single
         count = ListBox1.Items.Count
         LblFileCount.Text = count & "  Files"
         Exit Sub
 SkipErr:
-        Dim LenIt0 As Single
-        LenIt0 = Len(LblFldrPath.Text)
-        If LenIt0 = 3 Then LenIt0 = 2
-        LenIt0 = LenIt0 + 1     'Add 1 To The Directory Character Count So When Displaying We Begin At The Name And Not The Backslash
         Dim count0 As Single
         count0 = ListBox1.Items.Count
         LblFileCount.Text = count0 & "  Files"
@@ -327,10 +300,6 @@ SkipErr:
             StrExt = LblExt.Text
         Else : StrExt = "*"
         End If
-        Dim LenIt As Single
-        LenIt = Len(LblFldrPath.Text)
-        If LenIt = 3 Then LenIt = 2
-        LenIt = LenIt + 1
         Dim count As Single
         count = ListBox1.Items.Count
         LblFileCount.Text = count & "  Files"
@@ -342,10 +311,6 @@ SkipErr:
         FrmOptions.Show()
         Exit Sub
 SkipErr:
-        Dim LenIt2 As Single
-        LenIt2 = Len(LblFldrPath.Text)
-        If LenIt2 = 3 Then LenIt2 = 2
-        LenIt2 = LenIt2 + 1
         Dim count2 As Single
         count2 = ListBox1.Items.Count
         LblFileCount.Text = count2 & "  Files"
@@ -575,19 +540,11 @@ SkipErr:
         Else : lblFilePath.Text = "C:\Users"
         End If
         FrmOptions.txtbxSaveFolder.Text = lblFilePath.Text
-        Dim LenIt As Single
-        LenIt = Len(lblFilePath.Text)
-        If LenIt = 3 Then LenIt = 2
-        LenIt = LenIt + 1     'Add 1 To The Directory Character Count So When Displaying We Begin At The Name And Not The Backslash
         Dim count As Single
         count = ListBox1.Items.Count
         LblFileCount.Text = count & "  Files"
         Exit Sub
 SkipErr:
-        Dim LenIt0 As Single
-        LenIt0 = Len(lblFilePath.Text)
-        If LenIt0 = 3 Then LenIt0 = 2
-        LenIt0 = LenIt0 + 1     'Add 1 To The Directory Character Count So When Displaying We Begin At The Name And Not The Backslash
         Dim count0 As Single
         count0 = ListBox1.Items.Count
         LblFileCount.Text = count0 & "  Files"
