@@ -54,7 +54,7 @@ SkipErr:
         SaveSetting("FileName Listing", "Defaults", "Name", lblDefaultFileName.Text)
         SaveSetting("FileName Listing", "Defaults", "SubDir", LblSubDirectory.Text)
         SaveSetting("FileName Listing", "Defaults", "Dir", LblFldrPath.Text)
-        SaveSetting("FileName Listing", "Defaults", "Dir2", LblFilePath.Text)
+        SaveSetting("FileName Listing", "Defaults", "Dir2", lblFilePath.Text)
         SaveSetting("FileName Listing", "Defaults", "Path", LblShowPath.Text)
         SaveSetting("FileName Listing", "Defaults", "Comma", LblAddComma.Text)
         SaveSetting("FileName Listing", "Defaults", "FilenameState", LblFilenameState.Text)
@@ -139,9 +139,9 @@ SkipErr:
         End If
         '-------------------------------------------------------------------------------------
         If arrArgs(5) <> "" Then
-            LblFilePath.Text = arrArgs(5)
+            lblFilePath.Text = arrArgs(5)
             FrmOptions.txtbxSaveFolder.Text = arrArgs(5)
-        Else : LblFilePath.Text = GetSetting("FileName Listing", "Defaults", "Dir2", "C:\Users") : FrmOptions.txtbxSaveFolder.Text = GetSetting("FileName Listing", "Defaults", "Dir2", "C:\Users")
+        Else : lblFilePath.Text = GetSetting("FileName Listing", "Defaults", "Dir2", "C:\Users") : FrmOptions.txtbxSaveFolder.Text = GetSetting("FileName Listing", "Defaults", "Dir2", "C:\Users")
         End If
         '-------------------------------------------------------------------------------------
         If arrArgs(1) = "s1" Then
