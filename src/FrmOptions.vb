@@ -10,7 +10,7 @@ Public Class FrmOptions
             FrmMain.LblShowPath.Text = 1
         Else
             FrmMain.LblShowPath.Text = 0
-            ' Turning full paths off also turns file opening off, keeping the rule above.
+            ' Turning full paths off also turns file opening off, since opening needs full paths.
             ChkBxAllowFileOpening.Checked = False
         End If
     End Sub
@@ -18,7 +18,7 @@ Public Class FrmOptions
     Private Sub ChkBxComma_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ChkBxComma.CheckedChanged
         If ChkBxComma.Checked = True Then
             FrmMain.LblAddComma.Text = 1
-            ' Turning CSV on also turns file opening off, keeping the rule above.
+            ' Turning CSV on also turns file opening off, since opening needs CSV output off.
             ChkBxAllowFileOpening.Checked = False
         Else
             FrmMain.LblAddComma.Text = 0
