@@ -78,7 +78,7 @@ Public Class CommandLineTests
         Assert.Equal({"a.log", "a.txt", "b.txt"}, SavedList("list", "txt"))
         Assert.True(Run(Quoted("s1", "t", "list", Data, Out, Path.GetFileName(Data))))
         Assert.Empty(SavedList("list", "txt"))
-        Assert.True(Run(Quoted("s0", "t", "list", Data, Out, "a.")))
+        Assert.True(Run(Quoted("s0", "t", "list", Data, Out, "/a.")))
         Assert.Equal({"b.txt"}, SavedList("list", "txt"))
     End Sub
 
